@@ -402,7 +402,7 @@ Partial Class dlgSettings
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(291, 16)
         Me.Label7.TabIndex = 5
-        Me.Label7.Text = "Solar Flux Index && Sunspot Number Data Source"
+        Me.Label7.Text = "A-Index && K-Index Data Source"
         '
         'Label5
         '
@@ -412,7 +412,7 @@ Partial Class dlgSettings
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(188, 16)
         Me.Label5.TabIndex = 4
-        Me.Label5.Text = "A-Index && K-Index Data Source"
+        Me.Label5.Text = "Solar Flux Index && Sunspot Number Data Source"
         '
         'txtSSNdataURL
         '

@@ -600,10 +600,10 @@ Module modSolarData
             ' error.
             _ap = DGDdata(DGDdata.Count - 1).Ap         'get last entry in list
             _kp = -1
-            ' Index 0 of Kp is never read; the loop starts at 1 and stops at the first -1, so _kp
-            ' ends as the last filled reading of the newest day. Example: Kp(1..4) = 2, 3, -1, -1
-            ' gives 3. If Kp(1) is already -1, _kp stays at the -1 set just above.
-            For i As Integer = 1 To UBound(DGDdata(DGDdata.Count - 1).Kp)          'get last entry in list
+            ' The loop stops at the first -1, so _kp ends as the last filled reading of the newest
+            ' day. Example: Kp(0..3) = 2, 3, -1, -1 gives 3. If Kp(0) is already -1, _kp stays at
+            ' the -1 set just above.
+            For i As Integer = 0 To UBound(DGDdata(DGDdata.Count - 1).Kp)          'get last entry in list
                 If DGDdata(DGDdata.Count - 1).Kp(i) = -1 Then Exit For
                 _kp = DGDdata(DGDdata.Count - 1).Kp(i)       'get last entry in list
             Next
