@@ -218,7 +218,7 @@ Module modSolarData
             Dim subKeyName As String = "Software\" & MyInfo.Trademark & "\" & MyInfo.Name
             Dim regKey As RegistryKey = Registry.CurrentUser.OpenSubKey(subKeyName, False)
             'if the subkey doesn't exist, return default value
-            If IsNothing(regKey) Then Return Nothing
+            If IsNothing(regKey) Then Return DEFAULT_UpdateInterval
             'return value from registry
             Return CInt(regKey.GetValue("UpdateInterval", DEFAULT_UpdateInterval.ToString))
         End Get
@@ -520,7 +520,7 @@ Module modSolarData
     ''' <summary>
     ''' DSD is fetched before DGD, and a DSD failure stops before DGD is tried. Results go straight
     ''' into the module fields ByRef, so if DGD fails the SFI and SN fields already hold the new
-    ''' values.
+    ''' values. Only a fetch of both moves LastUpdateTime forward to now.
     ''' </summary>
     Friend Function GetSolarData(Optional ByRef ErrMsg As String = "") As Boolean
         Try
@@ -537,6 +537,7 @@ Module modSolarData
                 Throw New System.ApplicationException(ErrorMessage)
             End If
 
+            LastUpdateTime = Now
             Return True         'success
         Catch ex As Exception
             ErrMsg = ex.Message
