@@ -64,9 +64,10 @@ Public Class dlgSettings
         '   the default (center screen) if this is a first-time Load.
         Location = SetupWindowPosition
 
-        ' Runs after Location is set, so the fields fill in at the restored position. Its return
-        ' value is not checked.
-        Call DisplaySettings()
+        ' Runs after Location is set, so the fields fill in at the restored position. A failure
+        ' leaves the later fields unfilled, so it is shown to the user.
+        Dim ErrMsg As String = ""
+        If Not DisplaySettings(ErrMsg) Then MsgBox(ErrMsg, MsgBoxStyle.Exclamation, "ERROR")
 
     End Sub
 
@@ -145,6 +146,7 @@ Public Class dlgSettings
                 End If
 
         End Select
+        cPicker.Dispose()
 
     End Sub
 
@@ -358,15 +360,15 @@ Public Class dlgSettings
             ' For example, a stored SFI high limit of 450 becomes 400, the Maximum of udSFIhigh,
             ' before it is shown.
             If SFI_HighLimit.Value < CInt(udSFIhigh.Minimum) Then
-                SFI_HighLimit.Value = CInt(udSFIhigh.Minimum)
+                SFI_HighLimit = New LimitData(CInt(udSFIhigh.Minimum), SFI_HighLimit.ForeColor, SFI_HighLimit.BackColor)
             ElseIf SFI_HighLimit.Value > CInt(udSFIhigh.Maximum) Then
-                SFI_HighLimit.Value = CInt(udSFIhigh.Maximum)
+                SFI_HighLimit = New LimitData(CInt(udSFIhigh.Maximum), SFI_HighLimit.ForeColor, SFI_HighLimit.BackColor)
             End If
             udSFIhigh.Value = SFI_HighLimit.Value
             If SFI_LowLimit.Value < CInt(udSFIlow.Minimum) Then
-                SFI_LowLimit.Value = CInt(udSFIlow.Minimum)
+                SFI_LowLimit = New LimitData(CInt(udSFIlow.Minimum), SFI_LowLimit.ForeColor, SFI_LowLimit.BackColor)
             ElseIf SFI_LowLimit.Value > CInt(udSFIlow.Maximum) Then
-                SFI_LowLimit.Value = CInt(udSFIlow.Maximum)
+                SFI_LowLimit = New LimitData(CInt(udSFIlow.Maximum), SFI_LowLimit.ForeColor, SFI_LowLimit.BackColor)
             End If
             udSFIlow.Value = SFI_LowLimit.Value
 
@@ -378,15 +380,15 @@ Public Class dlgSettings
             lblLowAindex.ForeColor = Ap_LowLimit.ForeColor
             lblLowAindex.BackColor = Ap_LowLimit.BackColor
             If Ap_HighLimit.Value < CInt(udAhigh.Minimum) Then
-                Ap_HighLimit.Value = CInt(udAhigh.Minimum)
+                Ap_HighLimit = New LimitData(CInt(udAhigh.Minimum), Ap_HighLimit.ForeColor, Ap_HighLimit.BackColor)
             ElseIf Ap_HighLimit.Value > CInt(udAhigh.Maximum) Then
-                Ap_HighLimit.Value = CInt(udAhigh.Maximum)
+                Ap_HighLimit = New LimitData(CInt(udAhigh.Maximum), Ap_HighLimit.ForeColor, Ap_HighLimit.BackColor)
             End If
             udAhigh.Value = Ap_HighLimit.Value
             If Ap_LowLimit.Value < CInt(udAlow.Minimum) Then
-                Ap_LowLimit.Value = CInt(udAlow.Minimum)
+                Ap_LowLimit = New LimitData(CInt(udAlow.Minimum), Ap_LowLimit.ForeColor, Ap_LowLimit.BackColor)
             ElseIf Ap_LowLimit.Value > CInt(udAlow.Maximum) Then
-                Ap_LowLimit.Value = CInt(udAlow.Maximum)
+                Ap_LowLimit = New LimitData(CInt(udAlow.Maximum), Ap_LowLimit.ForeColor, Ap_LowLimit.BackColor)
             End If
             udAlow.Value = Ap_LowLimit.Value
 
@@ -398,15 +400,15 @@ Public Class dlgSettings
             lblLowKindex.ForeColor = Kp_LowLimit.ForeColor
             lblLowKindex.BackColor = Kp_LowLimit.BackColor
             If Kp_HighLimit.Value < CInt(udKhigh.Minimum) Then
-                Kp_HighLimit.Value = CInt(udKhigh.Minimum)
+                Kp_HighLimit = New LimitData(CInt(udKhigh.Minimum), Kp_HighLimit.ForeColor, Kp_HighLimit.BackColor)
             ElseIf Kp_HighLimit.Value > CInt(udKhigh.Maximum) Then
-                Kp_HighLimit.Value = CInt(udKhigh.Maximum)
+                Kp_HighLimit = New LimitData(CInt(udKhigh.Maximum), Kp_HighLimit.ForeColor, Kp_HighLimit.BackColor)
             End If
             udKhigh.Value = Kp_HighLimit.Value
             If Kp_LowLimit.Value < CInt(udKlow.Minimum) Then
-                Kp_HighLimit.Value = CInt(udKlow.Minimum)
+                Kp_LowLimit = New LimitData(CInt(udKlow.Minimum), Kp_LowLimit.ForeColor, Kp_LowLimit.BackColor)
             ElseIf Kp_LowLimit.Value > CInt(udKlow.Maximum) Then
-                Kp_HighLimit.Value = CInt(udKlow.Maximum)
+                Kp_LowLimit = New LimitData(CInt(udKlow.Maximum), Kp_LowLimit.ForeColor, Kp_LowLimit.BackColor)
             End If
             udKlow.Value = Kp_LowLimit.Value
 
@@ -418,15 +420,15 @@ Public Class dlgSettings
             lblLowSN.ForeColor = SN_LowLimit.ForeColor
             lblLowSN.BackColor = SN_LowLimit.BackColor
             If SN_HighLimit.Value < CInt(udSNhigh.Minimum) Then
-                SN_HighLimit.Value = CInt(udSNhigh.Minimum)
+                SN_HighLimit = New LimitData(CInt(udSNhigh.Minimum), SN_HighLimit.ForeColor, SN_HighLimit.BackColor)
             ElseIf SN_HighLimit.Value > CInt(udSNhigh.Maximum) Then
-                SN_HighLimit.Value = CInt(udSNhigh.Maximum)
+                SN_HighLimit = New LimitData(CInt(udSNhigh.Maximum), SN_HighLimit.ForeColor, SN_HighLimit.BackColor)
             End If
             udSNhigh.Value = SN_HighLimit.Value
             If SN_LowLimit.Value < CInt(udSNlow.Minimum) Then
-                SN_LowLimit.Value = CInt(udSNlow.Minimum)
+                SN_LowLimit = New LimitData(CInt(udSNlow.Minimum), SN_LowLimit.ForeColor, SN_LowLimit.BackColor)
             ElseIf SN_LowLimit.Value > CInt(udSNlow.Maximum) Then
-                SN_LowLimit.Value = CInt(udSNlow.Maximum)
+                SN_LowLimit = New LimitData(CInt(udSNlow.Maximum), SN_LowLimit.ForeColor, SN_LowLimit.BackColor)
             End If
             udSNlow.Value = SN_LowLimit.Value
 

@@ -73,9 +73,11 @@ Public Class frmHistory
     End Property
 
 
+    ' One font serves every redraw, so none is left undisposed when a chart's title font is replaced.
+    Private ReadOnly m_YTitleFont As New Font("Arial", 14, FontStyle.Bold)
     Private ReadOnly Property YTitleFont() As Font
         Get
-            Return New Font("Arial", 14, FontStyle.Bold)
+            Return m_YTitleFont
         End Get
     End Property
 

@@ -80,9 +80,9 @@ Public Class frmSolarData
 	 lblKp.MouseDown, lblSN.MouseDown
 		If e.Button = MouseButtons.Left Then
 			' Capture keeps mouse events coming to the form when a fast drag leaves the pointer
-			' outside it.
+			' outside it, so the start is kept in the form's coordinates even when a label is pressed.
 			Capture = True
-			m_DragStart = e.Location
+			m_DragStart = PointToClient(CType(sender, Control).PointToScreen(e.Location))
 			m_Dragging = True
 		End If
 	End Sub

@@ -46,7 +46,7 @@ Friend Module modCheckVersion
                               "v" & MyInfo.Version & " is currently installed." & vbCrLf &
                               Temp(0) & " is available." & vbCrLf & vbCrLf &
                               "Do you want to download & install the new version?",
-                              MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo,
+                              MsgBoxStyle.Question Or MsgBoxStyle.YesNo,
                               "NEW VERSION AVAILABLE!")
                 If msgQ = MsgBoxResult.Yes Then
                     My.Computer.Network.DownloadFile(strNewFileRemote, strNewFileLocal, "", "", True, 500, True)
@@ -70,12 +70,13 @@ Friend Module modCheckVersion
         request.Method = "HEAD"
 
         Try
-            Dim response As Net.HttpWebResponse = DirectCast(request.GetResponse(), Net.HttpWebResponse)
-            If response.StatusCode.ToString = "OK" Then
-                Return True
-            Else
-                Return False
-            End If
+            Using response As Net.HttpWebResponse = DirectCast(request.GetResponse(), Net.HttpWebResponse)
+                If response.StatusCode.ToString = "OK" Then
+                    Return True
+                Else
+                    Return False
+                End If
+            End Using
         Catch
             Return False
         End Try

@@ -770,13 +770,13 @@ Module modSolarData
         ' The working area is taken from the screen that holds the requested point, so the clamp
         ' uses that monitor's taskbar-free area.
         Dim screenArea As Rectangle = Screen.GetWorkingArea(NewPosition)
-        ' The right and bottom edges are clamped first and the lower bound of 0 is applied after,
-        ' so a window larger than the area ends up at 0. Example: area right edge 1920, width 800,
-        ' X = 1500 gives X = 1120.
+        ' The right and bottom edges are clamped first and the area's left and top edges are
+        ' applied after, so a window larger than the area ends up at its left or top edge. Example:
+        ' area right edge 1920, width 800, X = 1500 gives X = 1120.
         Dim newX As Integer = Math.Min(NewPosition.X, screenArea.Right - Window.Width)
         Dim newY As Integer = Math.Min(NewPosition.Y, screenArea.Bottom - Window.Height)
-        newX = Math.Max(newX, 0)
-        newY = Math.Max(newY, 0)
+        newX = Math.Max(newX, screenArea.Left)
+        newY = Math.Max(newY, screenArea.Top)
 
         'set the window's position
         Window.Location = New Point(newX, newY)
@@ -804,23 +804,24 @@ Module modSolarData
     End Function
 
     ''' <summary>
-    ''' Sends a HEAD request so no body is downloaded. Any exception, including error status codes
-    ''' and non-HTTP URLs that fail the cast, returns False.
+    ''' Sends a HEAD request so no body is downloaded. Any exception, including malformed URLs,
+    ''' error status codes and non-HTTP URLs that fail the cast, returns False.
     ''' </summary>
     Public Function URLExists(ByVal url As String) As Boolean
-        Dim Request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
-        Request.Method = "HEAD"
-
         Try
-            Dim Response As System.Net.HttpWebResponse = CType(Request.GetResponse(), System.Net.HttpWebResponse)
+            Dim Request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
+            Request.Method = "HEAD"
 
-            ' Only status OK counts; any other status that comes back without an exception also
-            ' returns False.
-            If Response.StatusCode.ToString = "OK" Then
-                Return True
-            Else
-                Return False
-            End If
+            Using Response As System.Net.HttpWebResponse = CType(Request.GetResponse(), System.Net.HttpWebResponse)
+
+                ' Only status OK counts; any other status that comes back without an exception also
+                ' returns False.
+                If Response.StatusCode.ToString = "OK" Then
+                    Return True
+                Else
+                    Return False
+                End If
+            End Using
         Catch
             Return False
         End Try

@@ -101,6 +101,17 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub Settings_AStoredLimitOutsideItsFieldIsClampedAndTheLaterFieldsStillFilled()
+        Kp_LowLimit = New LimitData(12, Color.Yellow, Color.Red)
+        SN_LowLimit = New LimitData(40, Color.Yellow, Color.Red)
+        Dim dlg As New dlgSettings
+        Assert.True(CallPrivate(dlg, "DisplaySettings", ""))
+        Assert.Equal(dlg.udKlow.Maximum, dlg.udKlow.Value)
+        Assert.Equal("9,Yellow,Red", Kp_LowLimit.ToString)
+        Assert.Equal(40D, dlg.udSNlow.Value)
+    End Sub
+
+    <Fact>
     Public Sub Settings_APickedColourIsSavedAndColoursTheStripAtTheNextRefresh()
         Dim strip As New frmSolarData
         strip.Show()
