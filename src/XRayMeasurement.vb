@@ -21,11 +21,11 @@ Public Class XRayMeasurement
 
     Public Overrides Function ToString() As String
         ' Mid is 1-based: characters 1-10 and 12-19 are kept, skipping the 11th between them.
-        Dim d1 As String = Mid(time_tag, 1, 10)
-        Dim t5 As String = Mid(time_tag, 12, 8)
+        Dim dateText As String = Mid(time_tag, 1, 10)
+        Dim timeText As String = Mid(time_tag, 12, 8)
         ' Invariant culture keeps the decimal point the same on every locale.
         Dim f As String = flux.ToString("e16", CultureInfo.InvariantCulture)
         Dim r As String = CStr(FluxToR(flux))
-        Return d1 & " " & t5 & "  " & f & "  " & r
+        Return dateText & " " & timeText & "  " & f & "  " & r
     End Function
 End Class

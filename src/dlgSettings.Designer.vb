@@ -38,7 +38,7 @@ Partial Class dlgSettings
     Friend WithEvents lblMedKindex As System.Windows.Forms.Label
     Friend WithEvents lblLowKindex As System.Windows.Forms.Label
     Friend WithEvents lblHighKindex As System.Windows.Forms.Label
-    Friend WithEvents txtSSNdataURL As System.Windows.Forms.TextBox
+    Friend WithEvents txtAKdataURL As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents txtSFIdataURL As System.Windows.Forms.TextBox
@@ -108,7 +108,7 @@ Partial Class dlgSettings
         Me.udKhigh = New System.Windows.Forms.NumericUpDown()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.txtSSNdataURL = New System.Windows.Forms.TextBox()
+        Me.txtAKdataURL = New System.Windows.Forms.TextBox()
         Me.txtSFIdataURL = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.upUpdateInterval = New System.Windows.Forms.NumericUpDown()
@@ -414,15 +414,15 @@ Partial Class dlgSettings
         Me.Label5.TabIndex = 4
         Me.Label5.Text = "Solar Flux Index && Sunspot Number Data Source"
         '
-        'txtSSNdataURL
+        'txtAKdataURL
         '
-        Me.txtSSNdataURL.BackColor = System.Drawing.Color.Gainsboro
-        Me.txtSSNdataURL.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtSSNdataURL.Location = New System.Drawing.Point(508, 109)
-        Me.txtSSNdataURL.Name = "txtSSNdataURL"
-        Me.txtSSNdataURL.ReadOnly = True
-        Me.txtSSNdataURL.Size = New System.Drawing.Size(489, 22)
-        Me.txtSSNdataURL.TabIndex = 3
+        Me.txtAKdataURL.BackColor = System.Drawing.Color.Gainsboro
+        Me.txtAKdataURL.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtAKdataURL.Location = New System.Drawing.Point(508, 109)
+        Me.txtAKdataURL.Name = "txtAKdataURL"
+        Me.txtAKdataURL.ReadOnly = True
+        Me.txtAKdataURL.Size = New System.Drawing.Size(489, 22)
+        Me.txtAKdataURL.TabIndex = 3
         '
         'txtSFIdataURL
         '
@@ -813,7 +813,7 @@ Partial Class dlgSettings
         'pnlDataSourceURLs
         '
         Me.pnlDataSourceURLs.BackColor = System.Drawing.Color.LemonChiffon
-        Me.pnlDataSourceURLs.Controls.Add(Me.txtSSNdataURL)
+        Me.pnlDataSourceURLs.Controls.Add(Me.txtAKdataURL)
         Me.pnlDataSourceURLs.Controls.Add(Me.txtSFIdataURL)
         Me.pnlDataSourceURLs.Controls.Add(Me.Label7)
         Me.pnlDataSourceURLs.Controls.Add(Me.Label15)

@@ -9,7 +9,7 @@ Public Class dlgSettings
     ''' dialog. With UpdateInterval at 5, LastUpdateTime becomes now minus 10 minutes, which is two
     ''' full intervals behind.
     ''' </summary>
-    Private Sub frmSetup_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+    Private Sub dlgSettings_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
 
         '   This next line causes the Data Update Display to show up to date
         '   and the program to immediately load and display the latest numbers
@@ -29,7 +29,7 @@ Public Class dlgSettings
 
     End Sub
 
-    Private Sub frmSolarDataSetup_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub dlgSettings_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim ToolTip1 As ToolTip
         Dim SetColorToolTip As String
 
@@ -269,7 +269,7 @@ Public Class dlgSettings
 
             '   Data sources
             txtSFIdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices/DSD.txt"
-            txtSSNdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices//DGD.txt"
+            txtAKdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices//DGD.txt"
 
             '   General Program Settings
             chkAlwaysOnTop.Checked = DEFAULT_AlwaysOnTop
@@ -341,7 +341,7 @@ Public Class dlgSettings
 
             '   Data sources
             txtSFIdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices/DSD.txt"
-            txtSSNdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices//DGD.txt"
+            txtAKdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices//DGD.txt"
 
             '   General Program Settings
             chkAlwaysOnTop.Checked = AlwaysOnTop

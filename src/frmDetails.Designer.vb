@@ -24,7 +24,7 @@ Partial Class frmDetails
         Me.pgSolarDataDetails = New System.Windows.Forms.TabPage()
         Me.pnlSolarDataDetailsTitle = New System.Windows.Forms.Panel()
         Me.lblSolarDataTitle = New System.Windows.Forms.Label()
-        Me.gpGeomagneticDataDetails = New System.Windows.Forms.TabPage()
+        Me.pgGeomagneticDataDetails = New System.Windows.Forms.TabPage()
         Me.pnlGeomagneticDataTitle = New System.Windows.Forms.Panel()
         Me.lblGeomagneticDataTitle = New System.Windows.Forms.Label()
         Me.pnlApLevels = New System.Windows.Forms.Panel()
@@ -50,7 +50,7 @@ Partial Class frmDetails
         Me.tabDetails.SuspendLayout()
         Me.pgSolarDataDetails.SuspendLayout()
         Me.pnlSolarDataDetailsTitle.SuspendLayout()
-        Me.gpGeomagneticDataDetails.SuspendLayout()
+        Me.pgGeomagneticDataDetails.SuspendLayout()
         Me.pnlGeomagneticDataTitle.SuspendLayout()
         Me.pnlApLevels.SuspendLayout()
         Me.pnlKpLevels.SuspendLayout()
@@ -84,7 +84,7 @@ Partial Class frmDetails
         '
         Me.tabDetails.Appearance = System.Windows.Forms.TabAppearance.Buttons
         Me.tabDetails.Controls.Add(Me.pgSolarDataDetails)
-        Me.tabDetails.Controls.Add(Me.gpGeomagneticDataDetails)
+        Me.tabDetails.Controls.Add(Me.pgGeomagneticDataDetails)
         Me.tabDetails.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.tabDetails.Location = New System.Drawing.Point(12, 12)
         Me.tabDetails.Name = "tabDetails"
@@ -123,19 +123,19 @@ Partial Class frmDetails
         Me.lblSolarDataTitle.Text = "Solar Flux Index and Data Details as of "
         Me.lblSolarDataTitle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'gpGeomagneticDataDetails
+        'pgGeomagneticDataDetails
         '
-        Me.gpGeomagneticDataDetails.BackColor = System.Drawing.Color.Khaki
-        Me.gpGeomagneticDataDetails.Controls.Add(Me.pnlGeomagneticDataTitle)
-        Me.gpGeomagneticDataDetails.Controls.Add(Me.pnlApLevels)
-        Me.gpGeomagneticDataDetails.Controls.Add(Me.pnlKpLevels)
-        Me.gpGeomagneticDataDetails.Controls.Add(Me.rtbGeomagneticDataDetails)
-        Me.gpGeomagneticDataDetails.Location = New System.Drawing.Point(4, 28)
-        Me.gpGeomagneticDataDetails.Name = "gpGeomagneticDataDetails"
-        Me.gpGeomagneticDataDetails.Padding = New System.Windows.Forms.Padding(3)
-        Me.gpGeomagneticDataDetails.Size = New System.Drawing.Size(900, 605)
-        Me.gpGeomagneticDataDetails.TabIndex = 1
-        Me.gpGeomagneticDataDetails.Text = "Geomagnetic Data Details"
+        Me.pgGeomagneticDataDetails.BackColor = System.Drawing.Color.Khaki
+        Me.pgGeomagneticDataDetails.Controls.Add(Me.pnlGeomagneticDataTitle)
+        Me.pgGeomagneticDataDetails.Controls.Add(Me.pnlApLevels)
+        Me.pgGeomagneticDataDetails.Controls.Add(Me.pnlKpLevels)
+        Me.pgGeomagneticDataDetails.Controls.Add(Me.rtbGeomagneticDataDetails)
+        Me.pgGeomagneticDataDetails.Location = New System.Drawing.Point(4, 28)
+        Me.pgGeomagneticDataDetails.Name = "pgGeomagneticDataDetails"
+        Me.pgGeomagneticDataDetails.Padding = New System.Windows.Forms.Padding(3)
+        Me.pgGeomagneticDataDetails.Size = New System.Drawing.Size(900, 605)
+        Me.pgGeomagneticDataDetails.TabIndex = 1
+        Me.pgGeomagneticDataDetails.Text = "Geomagnetic Data Details"
         '
         'pnlGeomagneticDataTitle
         '
@@ -387,7 +387,7 @@ Partial Class frmDetails
         Me.tabDetails.ResumeLayout(False)
         Me.pgSolarDataDetails.ResumeLayout(False)
         Me.pnlSolarDataDetailsTitle.ResumeLayout(False)
-        Me.gpGeomagneticDataDetails.ResumeLayout(False)
+        Me.pgGeomagneticDataDetails.ResumeLayout(False)
         Me.pnlGeomagneticDataTitle.ResumeLayout(False)
         Me.pnlApLevels.ResumeLayout(False)
         Me.pnlApLevels.PerformLayout()
@@ -399,7 +399,7 @@ Partial Class frmDetails
     Friend WithEvents rtbGeomagneticDataDetails As System.Windows.Forms.RichTextBox
     Friend WithEvents tabDetails As System.Windows.Forms.TabControl
     Friend WithEvents pgSolarDataDetails As System.Windows.Forms.TabPage
-    Friend WithEvents gpGeomagneticDataDetails As System.Windows.Forms.TabPage
+    Friend WithEvents pgGeomagneticDataDetails As System.Windows.Forms.TabPage
     Friend WithEvents pnlSolarDataDetailsTitle As System.Windows.Forms.Panel
     Friend WithEvents lblSolarDataTitle As System.Windows.Forms.Label
     Friend WithEvents pnlApLevels As System.Windows.Forms.Panel
