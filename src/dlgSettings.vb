@@ -268,15 +268,14 @@ Public Class dlgSettings
         Try
 
             '   Data sources
-            txtSFIdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices/DSD.txt"
-            txtAKdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices//DGD.txt"
+            txtSFIdataURL.Text = SolarDataURL
+            txtAKdataURL.Text = GeomagneticDataURL
 
             '   General Program Settings
             chkAlwaysOnTop.Checked = DEFAULT_AlwaysOnTop
             chkStartupVersionCheck.Checked = DEFAULT_StartupVersionCheck
-            ' This default is a literal rather than a DEFAULT_ constant, and it must stay between
-            ' 1 and 1440.
-            upUpdateInterval.Value = 5
+            ' The default must stay between 1 and 1440.
+            upUpdateInterval.Value = DEFAULT_UpdateInterval
 
             '   Solar Flux Index Stuff
             lblHighSFI.ForeColor = DEFAULT_SFI_HighLimit.ForeColor
@@ -340,8 +339,8 @@ Public Class dlgSettings
         Try
 
             '   Data sources
-            txtSFIdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices/DSD.txt"
-            txtAKdataURL.Text = "ftp://ftp.swpc.noaa.gov/pub/indices//DGD.txt"
+            txtSFIdataURL.Text = SolarDataURL
+            txtAKdataURL.Text = GeomagneticDataURL
 
             '   General Program Settings
             chkAlwaysOnTop.Checked = AlwaysOnTop

@@ -733,8 +733,7 @@ Module modSolarData
             Y = CInt(Val(vals(3)))
             Return New Date(Y, M, D, H, N, 0)
         Catch ex As Exception
-            ' Same as Date.MinValue, which callers can test for "not parsed".
-            Return #1/1/0001#
+            Return Date.MinValue
         End Try
     End Function
 
@@ -797,8 +796,8 @@ Module modSolarData
         Dim strCoord() As String = Split(newNum, ",")
         If Not strCoord.Length = 2 Then
             ReDim strCoord(1)
-            strCoord(0) = CStr(0)
-            strCoord(1) = CStr(0)
+            strCoord(0) = "0"
+            strCoord(1) = "0"
         End If
         Return New Point(CInt(Val(strCoord(0))), CInt(Val(strCoord(1))))
     End Function
