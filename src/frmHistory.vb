@@ -614,7 +614,6 @@ Public Class frmHistory
     ''' Redraws only the 30-day Kp chart from the current zoom and offset. Both scrollbars call it.
     ''' </summary>
     Private Sub Display30DayKp()
-        Dim x_i As Integer      ' Index to DGDdata
         Dim label As CustomLabel
 
         ' Retrieve Kp History horizontal scrollbar values

@@ -49,7 +49,6 @@ Public Class frmSolarData
 			If StartupVersionCheck Then CheckForNewVersion(MyInfo, False, "")
 
 			' Load Last Update Time
-			LastUpdateTime = #01/01/1900#
 			' Backdating by two intervals puts the last update well past the threshold checked in
 			' tmrMain_Tick, so a tick finds it overdue at once unless something moves it forward.
 			' Example: interval 15 gives 30 minutes ago.
@@ -202,15 +201,15 @@ Public Class frmSolarData
 		End If
 
 		' Format Ap Value
-		If Val(CurrentAp) < 0 Then
+		If CurrentAp < 0 Then
 			lblAp.ForeColor = Color.Yellow
 			lblAp.BackColor = Color.Red
 			lblAp.Text = "ERROR"
-		ElseIf Val(CurrentAp) <= Ap_LowLimit.Value Then
+		ElseIf CurrentAp <= Ap_LowLimit.Value Then
 			lblAp.ForeColor = Ap_LowLimit.ForeColor
 			lblAp.BackColor = Ap_LowLimit.BackColor
 			lblAp.Text = "A = " & CurrentAp.ToString
-		ElseIf Val(CurrentAp) >= Ap_HighLimit.Value Then
+		ElseIf CurrentAp >= Ap_HighLimit.Value Then
 			lblAp.ForeColor = Ap_HighLimit.ForeColor
 			lblAp.BackColor = Ap_HighLimit.BackColor
 			lblAp.Text = "A = " & CurrentAp.ToString
@@ -221,16 +220,16 @@ Public Class frmSolarData
 		End If
 
 		' Format Kp Value
-		If Val(CurrentKp) < 0 Then
+		If CurrentKp < 0 Then
 			lblKp.ForeColor = Color.Yellow
 			lblKp.BackColor = Color.Red
 			lblKp.Text = "Error"
-		ElseIf Val(CurrentKp) <= Kp_LowLimit.Value Then
+		ElseIf CurrentKp <= Kp_LowLimit.Value Then
 			lblKp.ForeColor = Kp_LowLimit.ForeColor
 			lblKp.BackColor = Kp_LowLimit.BackColor
 			' Example: a Kp of 3.333 shows as "K = 3.33".
 			lblKp.Text = "K = " & CurrentKp.ToString("0.00")
-		ElseIf Val(CurrentKp) >= Kp_HighLimit.Value Then
+		ElseIf CurrentKp >= Kp_HighLimit.Value Then
 			lblKp.ForeColor = Kp_HighLimit.ForeColor
 			lblKp.BackColor = Kp_HighLimit.BackColor
 			lblKp.Text = "K = " & CurrentKp.ToString("0.00")

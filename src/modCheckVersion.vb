@@ -87,14 +87,12 @@ Friend Module modCheckVersion
     ''' Supports version numbers with a minor part up to 99 and a build part up to 999.
     ''' </summary>
     Private Function VersionToInteger(VerStr As String) As Integer
-        Dim A As String
         Dim Temp() As String
 
-        A = Replace(VerStr, "v", "", 1, 1)
-        Temp = Split(A, ".")
+        Temp = Split(Replace(VerStr, "v", "", 1, 1), ".")
         ReDim Preserve Temp(2)
 
-        Return CInt((100000 * CInt(Temp(0))) + (1000 * CInt(Temp(1))) + CInt(Temp(2)))
+        Return (100000 * CInt(Temp(0))) + (1000 * CInt(Temp(1))) + CInt(Temp(2))
     End Function
 
 End Module

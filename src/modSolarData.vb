@@ -1,9 +1,7 @@
 Imports Microsoft.Win32
 Imports System.IO
 Imports System.Text
-Imports System.Security.Permissions
 Imports System.Net
-Imports System.Net.Sockets
 
 Module modSolarData
 
@@ -180,7 +178,7 @@ Module modSolarData
             'if the subkey doesn't exist, return default value
             If IsNothing(regKey) Then Return CBool(DEFAULT_AlwaysOnTop)
             'return value from registry
-            Return CBool(regKey.GetValue("AlwaysOnTop", DEFAULT_AlwaysOnTop.ToString))
+            Return CBool(regKey.GetValue("AlwaysOnTop", DEFAULT_AlwaysOnTop))
         End Get
         Set(value As Boolean)
             'save value to registry
@@ -198,7 +196,7 @@ Module modSolarData
             'if the subkey doesn't exist, return default value
             If IsNothing(regKey) Then Return CBool(DEFAULT_StartupVersionCheck)
             'return value from registry
-            Return CBool(regKey.GetValue("StartupVersionCheck", DEFAULT_StartupVersionCheck.ToString))
+            Return CBool(regKey.GetValue("StartupVersionCheck", DEFAULT_StartupVersionCheck))
         End Get
         Set(value As Boolean)
             'save value to registry
@@ -456,11 +454,11 @@ Module modSolarData
 
             ' Receives the path of the associated executable. Only the return code is used.
             Dim sbResult As New StringBuilder(255)
-            Dim lngResult As IntPtr = CType(FindExecutable(strFile, strDirectory, sbResult), IntPtr)
+            Dim intResult As Integer = FindExecutable(strFile, strDirectory, sbResult)
 
             ' FindExecutable returns error codes below 32. Here any such code is reported as the
             ' file having no associated program.
-            If lngResult.ToInt32 < 32 Then Return CanOpenFileReturnCodes.NoDefault
+            If intResult < 32 Then Return CanOpenFileReturnCodes.NoDefault
             Return CanOpenFileReturnCodes.NoError
         Catch ex As Exception
             Return CanOpenFileReturnCodes.UnknownError
