@@ -16,7 +16,7 @@ Public MustInherit Class ProgramTest
     Implements IDisposable
 
     Protected ReadOnly DataPath As String = Path.Combine(Path.GetTempPath(), "SolarData.Tests." & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
-    Private ReadOnly m_KeyName As String
+    Protected ReadOnly m_KeyName As String
     Private ReadOnly m_SavedSettings As New Dictionary(Of String, Object)
 
     Protected Sub New()

@@ -95,7 +95,7 @@ Public Class WindowTests
         CallPrivate(strip, "mnuSettings_Click", strip.mnuSettings, EventArgs.Empty)
 
         Assert.Equal("150,Blue,White", SFI_HighLimit.ToString)
-        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\" & MyInfo.Trademark & "\" & MyInfo.Name)
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(m_KeyName)
             Assert.Equal({"SFI_HighLimit", "SetupWindowPosition"}, key.GetValueNames.OrderBy(Function(n) n, StringComparer.Ordinal))
         End Using
     End Sub
